@@ -1,7 +1,7 @@
 Public Class HelpFrm
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub HelpFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -32,7 +32,7 @@ Module Gui
             UiThread.Start()
             Ready.WaitOne()
         End If
-        Runner.Invoke(
+        Dim Done As IAsyncResult = Runner.BeginInvoke(New Action(
             Sub()
                 Answers.Clear()
                 Seen.Clear()
@@ -43,7 +43,11 @@ Module Gui
                         Frm.Dispose()
                     Next
                 End Try
-            End Sub)
+            End Sub))
+        If Not Done.AsyncWaitHandle.WaitOne(60000) Then
+            Throw New TimeoutException("The program did not come back from a box: " & String.Join(" | ", Seen))
+        End If
+        Runner.EndInvoke(Done)
     End Sub
 
     ''' <summary>
@@ -75,14 +79,15 @@ Module Gui
         Dim Box As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If Box Is Nothing Then Return
         Dim Message As PropertyInfo = Box.GetType().GetProperty("UIAMessage", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Seen.Add(Box.Text & ": " & If(Message Is Nothing, "", Message.GetValue(Box)))
+        Dim Controls As List(Of Control) = AllControls(Box)
+        Seen.Add(Box.Text & ": " & If(Message IsNot Nothing, Message.GetValue(Box),
+                                      Controls.OfType(Of TextBoxBase).Select(Function(t) t.Text).FirstOrDefault()))
         Dim Reply As String = If(Answers.Count > 0, Answers.Dequeue(), "OK")
         If Reply = "Esc" Then
             GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {Keys.Escape})
             Return
         End If
         Dim Parts() As String = Reply.Split({":"c}, 2)
-        Dim Controls As List(Of Control) = AllControls(Box)
         If Parts.Length = 2 Then
             Controls.First(Function(c) TypeOf c Is TextBox OrElse
                                (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = Parts(1)
