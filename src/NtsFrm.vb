@@ -233,7 +233,7 @@ Public Class NtsFrm
             Case 2
                 strRadioGramItem = "ARL THREE "
             Case 3
-                strRadioGramItem = "ARL FOUR"
+                strRadioGramItem = "ARL FOUR "
             Case 4
                 strRadioGramItem = "ARL FIVE "
             Case 5
@@ -259,7 +259,7 @@ Public Class NtsFrm
             Case 15
                 strRadioGramItem = "ARL SIXTEEN "
             Case 16
-                strRadioGramItem = "ARL SVENTEEN "
+                strRadioGramItem = "ARL SEVENTEEN "
             Case 17
                 strRadioGramItem = "ARL EIGHTEEN "
             Case 18
