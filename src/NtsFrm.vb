@@ -639,11 +639,11 @@ ByVal e As System.EventArgs) Handles SaveMenu.Click
             Case "Edit/Read Formated Message"
                 ' FolderName holds only the file name. Example: a path ending "\formsgout\07.nts"
                 ' gives "07.nts".
-                FolderName = Mid(MyFileName, InStrRev(MyFileName, "\") + 1) 'get file name
+                FolderName = Mid(MyFileName, InStrRev(MyFileName, IO.Path.DirectorySeparatorChar) + 1) 'get file name
                 'If NR field does not equal file name then save under the new Nr field name
                 If FolderName <> NrTxt.Text & ".nts" Then
                     'Signal user if the message number already exists in the directory
-                    MsgNumExists = MsgNumCheck(Mid(MyFileName, 1, InStrRev(MyFileName, "\")))
+                    MsgNumExists = MsgNumCheck(Mid(MyFileName, 1, InStrRev(MyFileName, IO.Path.DirectorySeparatorChar)))
                     If MsgNumExists = "Yes" Then
                         ans2 = MsgBox("The message Number already exists." & vbCrLf & _
                                      "Do you want to over write the already stored Radio Gram" & vbCrLf & vbCrLf & _
@@ -656,7 +656,7 @@ ByVal e As System.EventArgs) Handles SaveMenu.Click
                     End If
                     ' A changed NR saves to a new file in the same folder. The file under the old
                     ' number stays.
-                    MyFileName = Mid(MyFileName, 1, InStrRev(MyFileName, "\")) & NrTxt.Text & ".nts"
+                    MyFileName = Mid(MyFileName, 1, InStrRev(MyFileName, IO.Path.DirectorySeparatorChar)) & NrTxt.Text & ".nts"
                 End If
                 FileOpen(FileNum, MyFileName, OpenMode.Output)
                 FileTxt = FreeFile() ' Get unused file number.
@@ -1269,7 +1269,7 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
         If lstNumArray.Items.Count <> 0 Then
             Dim BackSlash As String
             BackSlash = lstNumArray.Items(lstNumArray.Items.Count - 1)
-            BackSlash = Mid(BackSlash, InStrRev(BackSlash, "\") + 1)
+            BackSlash = Mid(BackSlash, InStrRev(BackSlash, IO.Path.DirectorySeparatorChar) + 1)
             ' Val reads the leading digits and stops at the extension, so "07.nts" and "07.txt"
             ' both give 7. A name without leading digits gives 0.
             JbNumber = Val(BackSlash)
@@ -1313,7 +1313,7 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
             Dim count As Long
             For count = 0 To lstNumArray.Items.Count - 1
                 BackSlash = lstNumArray.Items(count)
-                BackSlash = Mid(BackSlash, InStrRev(BackSlash, "\") + 1)
+                BackSlash = Mid(BackSlash, InStrRev(BackSlash, IO.Path.DirectorySeparatorChar) + 1)
 
                 ' The match is exact and case-sensitive: only NR plus ".nts" in lower case counts.
                 If BackSlash = NrTxt.Text & ".nts" Then

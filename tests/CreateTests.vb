@@ -16,4 +16,16 @@ Public Class CreateTests
                 Assert.Equal(Now.ToString("dd"), Frm.DayTxt.Text)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CreateTakesTheNumberAfterTheHighestSaved()
+        Run(Sub()
+                Dim Frm As NtsFrm = Start("006", "W1AW", "NEWINGTON CT")
+                For Each Name As String In {"03.nts", "07.nts", "07.txt"}
+                    IO.File.WriteAllText(IO.Path.Combine(DataDirPath, "formsgout", Name), "")
+                Next
+                Frm.CreateMenu.PerformClick()
+                Assert.Equal("08", Frm.NrTxt.Text)
+            End Sub)
+    End Sub
 End Class

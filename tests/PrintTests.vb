@@ -1,6 +1,8 @@
 Public Class PrintTests
     Private Function FilledIn() As NtsFrm
         Dim Frm As NtsFrm = Start("006", "W1AW", "NEWINGTON CT")
+        ' Each new window opens further down the screen; the print shows what is on it.
+        Frm.Location = Point.Empty
         Frm.CreateMenu.PerformClick()
         Frm.ToNameTxt.Text = "JOE SMITH"
         TypeKeys(Frm.MsgTxt, "arrived safely")
