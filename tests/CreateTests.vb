@@ -2,15 +2,15 @@ Public Class CreateTests
     <Fact>
     Public Sub CreateFillsTheNewMessage()
         Run(Sub()
-                Dim Frm As NtsFrm = Start("006", "W1AW", "NEWINGTON CT")
+                Dim Frm As NtsFrm = Start("006", "KA1XYZ", "HARTFORD CT")
                 Dim Now As Date = Date.UtcNow
                 Frm.CreateMenu.PerformClick()
                 Assert.Equal("Create Formated Message", Frm.Text)
                 Assert.Equal("01", Frm.NrTxt.Text)
                 Assert.Equal("ROUTINE", Frm.PrecCombo.Text)
                 Assert.Equal("NONE", Frm.HandTxt.Text)
-                Assert.Equal("W1AW", Frm.StnOrigTxt.Text)
-                Assert.Equal("NEWINGTON CT", Frm.PlaceOrigTxt.Text)
+                Assert.Equal("KA1XYZ", Frm.StnOrigTxt.Text)
+                Assert.Equal("HARTFORD CT", Frm.PlaceOrigTxt.Text)
                 Assert.Equal(Now.ToString("HH:mm"), Frm.TimeTxt.Text)
                 Assert.Equal(Now.ToString("MMM", Globalization.CultureInfo.InvariantCulture).ToUpper(), Frm.MonthTxt.Text)
                 Assert.Equal(Now.ToString("dd"), Frm.DayTxt.Text)

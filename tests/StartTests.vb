@@ -21,4 +21,14 @@ Public Class StartTests
                 Assert.False(IO.File.Exists(IO.Path.Combine(DataDirPath, "RadioGram.ini")))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub OldIniIsDeletedAndTheQuestionsAskedAgain()
+        Run(Sub()
+                Answer("OK", "OK:k1abc", "OK:boston ma")
+                Start("005", "W1AW", "NEWINGTON CT")
+                Assert.StartsWith("RadioGram old .ini file found: RadioGram has found an old RadioGram.ini file.", Seen(0))
+                Assert.Equal({"006", "K1ABC", "BOSTON MA"}, ReadLines("RadioGram.ini"))
+            End Sub)
+    End Sub
 End Class
