@@ -15,6 +15,22 @@ Public Class SaveTests
         Return Frm
     End Function
 
+    ''' <summary>
+    ''' Receive, the fields of a received message, then Save.
+    ''' </summary>
+    Friend Shared Sub SaveReceived(ByVal Frm As NtsFrm)
+        Frm.ReceiveMenu.PerformClick()
+        Frm.NrTxt.Text = "05"
+        Frm.PrecCombo.SelectedIndex = 2
+        Frm.StnOrigTxt.Text = "K1ABC"
+        Frm.PlaceOrigTxt.Text = "BOSTON MA"
+        Frm.CheckTxt.Text = "3"
+        Frm.ToNameTxt.Text = "ANN LEE"
+        Frm.MsgTxt.Text = "HAPPY BIRTHDAY MOM"
+        Frm.SignatureTxt.Text = "BOB"
+        Frm.SaveMenu.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub CreatedMessageIsWrittenAsNtsAndTxt()
         Run(Sub()
@@ -63,16 +79,7 @@ Public Class SaveTests
     Public Sub ReceivedMessageIsWrittenUnderItsStation()
         Run(Sub()
                 Dim Frm As NtsFrm = Created()
-                Frm.ReceiveMenu.PerformClick()
-                Frm.NrTxt.Text = "05"
-                Frm.PrecCombo.SelectedIndex = 2
-                Frm.StnOrigTxt.Text = "K1ABC"
-                Frm.PlaceOrigTxt.Text = "BOSTON MA"
-                Frm.CheckTxt.Text = "3"
-                Frm.ToNameTxt.Text = "ANN LEE"
-                Frm.MsgTxt.Text = "HAPPY BIRTHDAY MOM"
-                Frm.SignatureTxt.Text = "BOB"
-                Frm.SaveMenu.PerformClick()
+                SaveReceived(Frm)
                 Assert.Empty(Seen)
                 Assert.Equal("K1ABC", ReadLines("formsgin", "K1ABC", "05.nts")(3))
                 Assert.Equal("NR 05 W K1ABC 3 BOSTON MA   ", ReadLines("formsgin", "K1ABC", "05.txt")(0))
