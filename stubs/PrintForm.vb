@@ -49,8 +49,8 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
                 Doc.DocumentName = DocumentName
                 Doc.PrinterSettings = PrinterSettings
                 Doc.DefaultPageSettings = PrinterSettings.DefaultPageSettings
-                If PrintAction = PrintAction.PrintToFile Then
-                    PrinterSettings.PrintToFile = True
+                PrinterSettings.PrintToFile = (PrintAction = PrintAction.PrintToFile)
+                If PrinterSettings.PrintToFile Then
                     PrinterSettings.PrintFileName = PrintFileName
                 End If
                 AddHandler Doc.PrintPage,
