@@ -49,7 +49,7 @@ Public Class NtsFrm
                 End Select
             Case "!" 'Translate an ! to it spelt out form
                 MsgTxt.Text = RTrim(MsgTxt.Text)
-                MsgTxt.AppendText(" Explanation Point")
+                MsgTxt.AppendText(" EXPLANATION POINT")
                 e.Handled = True
             Case "@" 'Translate a @ to it spelt out form
                 MsgTxt.Text = RTrim(MsgTxt.Text)

@@ -78,7 +78,7 @@ Partial Class PeriodFrm
         '
         'PeriodFrm
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(580, 200)
         Me.Controls.Add(Me.DecCmd)

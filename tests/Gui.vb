@@ -13,6 +13,10 @@ Module Gui
     ''' "caption: message" of every box answered, in order.
     ''' </summary>
     Public ReadOnly Seen As New List(Of String)
+    ''' <summary>
+    ''' Called with each box before it is answered, to look at it as shown.
+    ''' </summary>
+    Public Looking As Action(Of Form)
 
     Sub Run(ByVal Steps As Action)
         If Runner Is Nothing Then
@@ -36,6 +40,7 @@ Module Gui
             Sub()
                 Answers.Clear()
                 Seen.Clear()
+                Looking = Nothing
                 Try
                     Steps()
                 Finally
@@ -79,6 +84,7 @@ Module Gui
         Dim Box As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If Box Is Nothing Then Return
         Dim Message As PropertyInfo = Box.GetType().GetProperty("UIAMessage", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If Looking IsNot Nothing Then Looking(Box)
         Dim Controls As List(Of Control) = AllControls(Box)
         Seen.Add(Box.Text & ": " & If(Message IsNot Nothing, Message.GetValue(Box),
                                       Controls.OfType(Of TextBoxBase).Select(Function(t) t.Text).FirstOrDefault()))

@@ -5,7 +5,7 @@ Public Class TypingTests
                 Dim Frm As NtsFrm = SaveTests.Created()
                 Frm.MsgTxt.Text = ""
                 TypeKeys(Frm.MsgTxt, "go   now  " & vbCr & "ok !")
-                Assert.Equal("GO NOW" & vbCrLf & "OK Explanation Point", Frm.MsgTxt.Text)
+                Assert.Equal("GO NOW" & vbCrLf & "OK EXPLANATION POINT", Frm.MsgTxt.Text)
             End Sub)
     End Sub
 
@@ -19,7 +19,7 @@ Public Class TypingTests
                     {"-"c, " DASH"}, {"_"c, " UNDERSCORE"}, {"+"c, " PLUS"}, {"="c, " EQUALS"}, {"~"c, " TILDE"},
                     {"{"c, " OPEN BRACE"}, {"}"c, " CLOSE BRACE"}, {"["c, " OPEN BRACKET"}, {"]"c, " CLOSE BRACKET"},
                     {"\"c, " BACKSLASH"}, {":"c, " COLON"}, {";"c, " SEMICOLON"}, {""""c, " QUOTE"}, {","c, " COMMA"},
-                    {"<"c, " LESS THAN SIGN"}, {">"c, " GREATER THAN SIGN"}, {"?"c, " QUERY"}}
+                    {"<"c, " LESS THAN SIGN"}, {">"c, " GREATER THAN SIGN"}, {"?"c, " QUERY"}, {"!"c, " EXPLANATION POINT"}}
                 ' After a line break these start without a space; the others keep theirs.
                 Dim NoSpaceAfterBreak As String = "#$%(+{["""
                 For Each Symbol As KeyValuePair(Of Char, String) In Spelt
@@ -39,8 +39,22 @@ Public Class TypingTests
                 Dim Frm As NtsFrm = SaveTests.Created()
                 Frm.MsgTxt.Text = ""
                 Answer("Period at the end of a sentance", "Dot in URL or Email Address", "Decimal Point")
+                ' Mono draws no text in a button too short for it: each choice must show some dark
+                ' pixels inside its border and focus rectangle.
+                Dim Blank As New List(Of String)
+                Looking = Sub(Box)
+                              For Each Choice As Button In Box.Controls.OfType(Of Button)()
+                                  Using Shot As New Bitmap(Choice.Width, Choice.Height)
+                                      Choice.DrawToBitmap(Shot, New Rectangle(Point.Empty, Choice.Size))
+                                      If Not (From X In Enumerable.Range(6, Choice.Width - 12) From Y In Enumerable.Range(6, Choice.Height - 12)
+                                              Where Shot.GetPixel(X, Y).GetBrightness() < 0.3).Any() Then Blank.Add(Choice.Text)
+                                  End Using
+                              Next
+                          End Sub
                 TypeKeys(Frm.MsgTxt, "end. www.arrl 3.5")
                 Assert.Equal("END X WWW DOTARRL 3R5", Frm.MsgTxt.Text)
+                Assert.Equal(3, Seen.Count)
+                Assert.Empty(Blank)
             End Sub)
     End Sub
 
