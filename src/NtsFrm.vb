@@ -211,7 +211,7 @@ Public Class NtsFrm
     End Sub
     Private Sub MsgTxt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) _
                                  Handles MsgTxt.LostFocus
-        ' An empty message is set to 0 here because CheckCompute would count it as 1.
+        ' An empty message is set to a plain 0 here, without the ARL prefix CheckCompute keeps.
         If MsgTxt.TextLength = 0 Then
             CheckTxt.Text = "0"
         Else
@@ -341,19 +341,17 @@ Public Class NtsFrm
         MyMsg = Trim(MyMsg)
         MyMsg = MyMsg & Space(1)
 
-        ' The trailing space added above always leaves one empty last element, hence words.Length
-        ' - 1. Example: "HELLO WORLD" becomes "HELLO WORLD ", splits into 3 parts and gives 2.
-        ' Each extra space between words adds an empty element that is counted too. An empty
-        ' message gives 1, which is why MsgTxt_LostFocus writes 0 itself.
-        Dim words() = MyMsg.Split(SpaceArray) ' Split the string into words.
+        ' Empty elements, from the trailing space added above or from an empty line between two
+        ' lines, are dropped. Example: "HELLO" & vbCrLf & vbCrLf & "WORLD" gives 2.
+        Dim words() = MyMsg.Split(SpaceArray, StringSplitOptions.RemoveEmptyEntries) ' Split the string into words.
 
         ' Keeps an "ARL " prefix already in the check field, giving for example "ARL 2" instead of
         ' "2".
         If InStr(CheckTxt.Text, "ARL") Then
-            CheckTxt.Text = "ARL " & Trim(Str(words.Length - 1)) 'Count words in array
+            CheckTxt.Text = "ARL " & Trim(Str(words.Length)) 'Count words in array
         Else
             ' Str puts a leading space before a positive number, hence the Trim.
-            CheckTxt.Text = Trim(Str(words.Length - 1)) 'Count words in array
+            CheckTxt.Text = Trim(Str(words.Length)) 'Count words in array
         End If
     End Sub
     'This is the form load routine
@@ -1157,8 +1155,7 @@ ByVal e As System.EventArgs) Handles CreateMenu.Click
         'Set New NR number
         JbNumber = JbNumber + 1
         NrTxt.Text = Trim(Str(JbNumber))
-        ' Two-digit padding keeps names 01 to 99 in numeric order when GetNewMsgNum sorts them as
-        ' text.
+        ' Two-digit padding keeps names 01 to 99 in numeric order when they are sorted as text.
         If Len(NrTxt.Text) < 2 Then
             NrTxt.Text = "0" & NrTxt.Text
         End If
@@ -1260,7 +1257,7 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
         Dim lstNumArray As New ListBox
         Dim FoundFile As String
         Dim FileListNum As ReadOnlyCollection(Of String)
-        ' All paths come from one folder, so sorting them as text puts the highest file name last.
+        ' Sorted as text, "99.nts" comes after "100.nts", so every name is read below.
         lstNumArray.Sorted = True
         FileListNum = My.Computer.FileSystem.GetFiles(DataDirPath & "\formsgout\")
         For Each FoundFile In FileListNum
@@ -1268,11 +1265,13 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
         Next
         If lstNumArray.Items.Count <> 0 Then
             Dim BackSlash As String
-            BackSlash = lstNumArray.Items(lstNumArray.Items.Count - 1)
-            BackSlash = Mid(BackSlash, InStrRev(BackSlash, IO.Path.DirectorySeparatorChar) + 1)
-            ' Val reads the leading digits and stops at the extension, so "07.nts" and "07.txt"
-            ' both give 7. A name without leading digits gives 0.
-            JbNumber = Val(BackSlash)
+            JbNumber = 0
+            For Each BackSlash In lstNumArray.Items
+                BackSlash = Mid(BackSlash, InStrRev(BackSlash, IO.Path.DirectorySeparatorChar) + 1)
+                ' Val reads the leading digits and stops at the extension, so "07.nts" and "07.txt"
+                ' both give 7. A name without leading digits gives 0. The highest number is kept.
+                If Val(BackSlash) > JbNumber Then JbNumber = Val(BackSlash)
+            Next
         Else
             JbNumber = 0
         End If
@@ -1327,8 +1326,8 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
             RetStr = "Yes"
         Else
             RetStr = "No"
-            lstNumArray.Dispose()
         End If
+        lstNumArray.Dispose()
         Return (RetStr)
     End Function
 #Region "DoubleClick function"

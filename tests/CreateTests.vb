@@ -26,6 +26,11 @@ Public Class CreateTests
                 Next
                 Frm.CreateMenu.PerformClick()
                 Assert.Equal("08", Frm.NrTxt.Text)
+                For Each Name As String In {"99.nts", "100.nts"}
+                    IO.File.WriteAllText(IO.Path.Combine(DataDirPath, "formsgout", Name), "")
+                Next
+                Frm.CreateMenu.PerformClick()
+                Assert.Equal("101", Frm.NrTxt.Text)
             End Sub)
     End Sub
 End Class
