@@ -1,7 +1,7 @@
 Module Constants
 
     Public TextToPrint As String
-    Public JbNumber As Integer
+    Public MsgNumber As Integer
     Public MyFileName As String
     Public MyCall As String
     Public PlaceOfOrg As String

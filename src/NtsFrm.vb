@@ -1149,12 +1149,12 @@ ByVal e As System.EventArgs) Handles CreateMenu.Click
         MonthArray(10) = "OCT"
         MonthArray(11) = "NOV"
         MonthArray(12) = "DEC"
-        ' JbNumber is the highest number found in formsgout, and the new message gets the next
+        ' MsgNumber is the highest number found in formsgout, and the new message gets the next
         ' one. Example: a highest file of 07.nts gives NR "08". An empty folder gives "01".
         GetNewMsgNum()
         'Set New NR number
-        JbNumber = JbNumber + 1
-        NrTxt.Text = Trim(Str(JbNumber))
+        MsgNumber = MsgNumber + 1
+        NrTxt.Text = Trim(Str(MsgNumber))
         ' Two-digit padding keeps names 01 to 99 in numeric order when they are sorted as text.
         If Len(NrTxt.Text) < 2 Then
             NrTxt.Text = "0" & NrTxt.Text
@@ -1265,15 +1265,15 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
         Next
         If lstNumArray.Items.Count <> 0 Then
             Dim BackSlash As String
-            JbNumber = 0
+            MsgNumber = 0
             For Each BackSlash In lstNumArray.Items
                 BackSlash = Mid(BackSlash, InStrRev(BackSlash, IO.Path.DirectorySeparatorChar) + 1)
                 ' Val reads the leading digits and stops at the extension, so "07.nts" and "07.txt"
                 ' both give 7. A name without leading digits gives 0. The highest number is kept.
-                If Val(BackSlash) > JbNumber Then JbNumber = Val(BackSlash)
+                If Val(BackSlash) > MsgNumber Then MsgNumber = Val(BackSlash)
             Next
         Else
-            JbNumber = 0
+            MsgNumber = 0
         End If
         lstNumArray.Dispose()
     End Sub
