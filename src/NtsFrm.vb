@@ -469,7 +469,7 @@ ByVal e As System.EventArgs) Handles SaveMenu.Click
         Dim MsgNumExists As String = Nothing
         Dim ans, ans2 As MsgBoxResult
         Dim FileNameTxt As String
-        Dim FolderName, Precedence As String
+        Dim FileName, Precedence As String
 
         '************************************ start of new msg number check and increment
         If Me.Text = "RadioGram By SELLARIX" Then
@@ -635,11 +635,11 @@ ByVal e As System.EventArgs) Handles SaveMenu.Click
         ' branch above changes where, or whether, a message is saved.
         Select Case Me.Text
             Case "Edit/Read Formated Message"
-                ' FolderName holds only the file name. Example: a path ending "\formsgout\07.nts"
+                ' Only the file name is kept. Example: a path ending "\formsgout\07.nts"
                 ' gives "07.nts".
-                FolderName = Mid(MyFileName, InStrRev(MyFileName, IO.Path.DirectorySeparatorChar) + 1) 'get file name
+                FileName = Mid(MyFileName, InStrRev(MyFileName, IO.Path.DirectorySeparatorChar) + 1) 'get file name
                 'If NR field does not equal file name then save under the new Nr field name
-                If FolderName <> NrTxt.Text & ".nts" Then
+                If FileName <> NrTxt.Text & ".nts" Then
                     'Signal user if the message number already exists in the directory
                     MsgNumExists = MsgNumCheck(Mid(MyFileName, 1, InStrRev(MyFileName, IO.Path.DirectorySeparatorChar)))
                     If MsgNumExists = "Yes" Then
@@ -1264,13 +1264,13 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
             lstNumArray.Items.Add(FoundFile)
         Next
         If lstNumArray.Items.Count <> 0 Then
-            Dim BackSlash As String
+            Dim FileName As String
             MsgNumber = 0
-            For Each BackSlash In lstNumArray.Items
-                BackSlash = Mid(BackSlash, InStrRev(BackSlash, IO.Path.DirectorySeparatorChar) + 1)
+            For Each FileName In lstNumArray.Items
+                FileName = Mid(FileName, InStrRev(FileName, IO.Path.DirectorySeparatorChar) + 1)
                 ' Val reads the leading digits and stops at the extension, so "07.nts" and "07.txt"
                 ' both give 7. A name without leading digits gives 0. The highest number is kept.
-                If Val(BackSlash) > MsgNumber Then MsgNumber = Val(BackSlash)
+                If Val(FileName) > MsgNumber Then MsgNumber = Val(FileName)
             Next
         Else
             MsgNumber = 0
@@ -1298,7 +1298,7 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
         Dim FoundFile As String
         Dim MsgNumExists As Boolean
         Dim lstNumArray As New ListBox
-        Dim BackSlash As String
+        Dim FileName As String
         Dim FileList As ReadOnlyCollection(Of String)
         Dim RetStr As String
         MsgNumExists = False
@@ -1311,11 +1311,11 @@ ByVal e As System.EventArgs) Handles ReceiveMenu.Click
         If lstNumArray.Items.Count <> 0 Then
             Dim count As Long
             For count = 0 To lstNumArray.Items.Count - 1
-                BackSlash = lstNumArray.Items(count)
-                BackSlash = Mid(BackSlash, InStrRev(BackSlash, IO.Path.DirectorySeparatorChar) + 1)
+                FileName = lstNumArray.Items(count)
+                FileName = Mid(FileName, InStrRev(FileName, IO.Path.DirectorySeparatorChar) + 1)
 
                 ' The match is exact and case-sensitive: only NR plus ".nts" in lower case counts.
-                If BackSlash = NrTxt.Text & ".nts" Then
+                If FileName = NrTxt.Text & ".nts" Then
                     MsgNumExists = True
                     Exit For
                 End If
