@@ -20,7 +20,7 @@ Public Class NtsFrm
             Case " " 'If the previous character was a space do not add another one
                 ' A second space in a row trims and re-adds one space, so a run of spaces leaves
                 ' exactly one.
-                If LastChar = CType(" ", Char) Then
+                If LastChar = " "c Then
                     MsgTxt.Text = RTrim(MsgTxt.Text)
                     MsgTxt.AppendText(" ")
                     e.Handled = True
@@ -816,13 +816,6 @@ ByVal e As System.EventArgs) Handles SaveMenu.Click
         End If
 
         'File line #17
-        Dim MsgBack As New TextBox()
-        ' MsgBack is never added to the form. It only holds the upper-cased message for the .txt
-        ' copy and is disposed at the end.
-        MsgBack.Visible = False
-        MsgBack.Multiline = True
-        MsgBack.WordWrap = True
-        MsgBack.Text = UCase(MsgTxt.Text)
         ' The message is stored as a line count followed by the text. OpenMenu_Click reads exactly
         ' that many lines back, so the count must directly precede the text.
         PrintLine(FileNum, MsgTxt.Lines.Length)
@@ -830,7 +823,7 @@ ByVal e As System.EventArgs) Handles SaveMenu.Click
 
         'Write form data to TXT File
         PrintLine(FileTxt, "BT")
-        PrintLine(FileTxt, MsgBack.Text)
+        PrintLine(FileTxt, UCase(MsgTxt.Text))
         PrintLine(FileTxt, "BT")
 
         'File line #18
@@ -914,8 +907,6 @@ ByVal e As System.EventArgs) Handles SaveMenu.Click
         ' save then asks again about create or receive.
         CheckTxt.ReadOnly = False
         Me.Text = "RadioGram By SELLARIX"
-        'Dispose MsgBack textbox
-        MsgBack.Dispose()
     End Sub
     'Print out form per print menu
     Private Sub PrintMenu_Click(ByVal sender As System.Object, _
